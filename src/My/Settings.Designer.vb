@@ -43,6 +43,42 @@ Namespace My
                 Return defaultInstance
             End Get
         End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property Format() As String
+            Get
+                Return CType(Me("Format"),String)
+            End Get
+            Set
+                Me("Format") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("")>  _
+        Public Property Savepath() As String
+            Get
+                Return CType(Me("Savepath"),String)
+            End Get
+            Set
+                Me("Savepath") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("203.0.113.20")>  _
+        Public Property Server() As String
+            Get
+                Return CType(Me("Server"),String)
+            End Get
+            Set
+                Me("Server") = value
+            End Set
+        End Property
     End Class
 End Namespace
 
