@@ -8,7 +8,7 @@ Public Class Form1
 
     Private Function Serverping()
         ' True only when the host answers within 1000 ms.
-        If My.Computer.Network.Ping("203.0.113.20", 1000) = True Then
+        If My.Computer.Network.Ping(My.Settings.Server, 1000) = True Then
             Return True
         Else
             Return False
@@ -57,6 +57,34 @@ Public Class Form1
 
     Private WithEvents wx As New WebClient
 
+    Public Sub Herunterladen()
+        Dim Datei As String = IO.Path.Combine(IO.Path.GetTempPath(), My.Settings.Format)
+        StatusText = "Download wird gestartet..."
+        wx.DownloadFileAsync(New Uri("http://" & My.Settings.Server & "/Server_Manager.zip"), Datei, Datei)
+    End Sub
+
+    Private Sub wx_DownloadProgressChanged(sender As Object, e As DownloadProgressChangedEventArgs) Handles wx.DownloadProgressChanged
+        StatusText = "Download: " & e.ProgressPercentage & "%"
+    End Sub
+
+    Private Sub wx_DownloadFileCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs) Handles wx.DownloadFileCompleted
+        If e.Error IsNot Nothing Then
+            StatusText = "Download fehlgeschlagen: " & e.Error.Message
+        Else
+            Installieren(e.UserState)
+        End If
+    End Sub
+
+    ' Unpacks the zip into Savepath and saves the settings, so that the next start finds the installation.
+    Public Sub Installieren(Datei As String)
+        StatusText = "Dateien werden entpackt..."
+        Using zip As ZipFile = ZipFile.Read(Datei)
+            zip.ExtractAll(My.Settings.Savepath, ExtractExistingFileAction.OverwriteSilently)
+        End Using
+        My.Settings.Save()
+        StatusText = "Installation abgeschlossen"
+    End Sub
+
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Left = (Screen.PrimaryScreen.WorkingArea.Width - Me.Width) / 2
         Me.Top = (Screen.PrimaryScreen.WorkingArea.Height - Me.Height) / 2
@@ -66,7 +94,7 @@ Public Class Form1
         Me.MaximizeBox = False
     End Sub
 
-    Private Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
+    Public Sub Form1_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
 
         Dim result As DialogResult = MsgBox("Willst du das Setup wirklich abbrechen?", vbQuestion + vbYesNo, "Setup abbrechen")
         ' End stops the whole application, not only this form.
