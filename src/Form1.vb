@@ -8,11 +8,15 @@ Public Class Form1
 
     Private Function Serverping()
         ' True only when the host answers within 1000 ms.
-        If My.Computer.Network.Ping(My.Settings.Server, 1000) = True Then
-            Return True
-        Else
+        Try
+            If My.Computer.Network.Ping(My.Settings.Server, 1000) = True Then
+                Return True
+            Else
+                Return False
+            End If
+        Catch ex As Exception
             Return False
-        End If
+        End Try
     End Function
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click

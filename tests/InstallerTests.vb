@@ -91,7 +91,7 @@ Public Class InstallerTests
     End Sub
 
     <Fact>
-    Sub WeiterWithTheServerAnsweringLeadsToLizens()
+    Sub WeiterLeadsToLizensWhenTheServerAnswersElseToExterndw()
         My.Settings.Server = "127.0.0.1"
         My.Settings.Savepath = NeuerOrdner()
         My.Forms.Form1.Show()
@@ -99,6 +99,12 @@ Public Class InstallerTests
         Assert.False(My.Forms.Form1.Button1.Enabled)
         Assert.False(My.Forms.Form1.Visible)
         Assert.True(My.Forms.Lizens.Visible)
+        ' A server that can't be reached at all, as with no network, makes the ping throw.
+        My.Forms.Form1 = Nothing
+        My.Settings.Server = "server.invalid"
+        My.Forms.Form1.Show()
+        My.Forms.Form1.Button1.PerformClick()
+        Assert.True(My.Forms.Externdw.Visible)
     End Sub
 
     <Fact>
