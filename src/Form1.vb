@@ -82,9 +82,14 @@ Public Class Form1
     ' Unpacks the zip into Savepath and saves the settings, so that the next start finds the installation.
     Public Sub Installieren(Datei As String)
         StatusText = "Dateien werden entpackt..."
-        Using zip As ZipFile = ZipFile.Read(Datei)
-            zip.ExtractAll(My.Settings.Savepath, ExtractExistingFileAction.OverwriteSilently)
-        End Using
+        Try
+            Using zip As ZipFile = ZipFile.Read(Datei)
+                zip.ExtractAll(My.Settings.Savepath, ExtractExistingFileAction.OverwriteSilently)
+            End Using
+        Catch ex As Exception
+            StatusText = "Installation fehlgeschlagen: " & ex.Message
+            Exit Sub
+        End Try
         My.Settings.Save()
         StatusText = "Installation abgeschlossen"
     End Sub

@@ -121,13 +121,17 @@ Public Class InstallerTests
     End Sub
 
     <Fact>
-    Sub FailedDownloadInstallsNothingAndSaysWhy()
+    Sub FailedDownloadOrUnpackingInstallsNothingAndSaysWhy()
         My.Settings.Savepath = NeuerOrdner()
         Using Server As Net.HttpListener = Bediene(Nothing)
             My.Forms.Form1.Herunterladen()
             Warte(Function() My.Forms.Form1.StatusText.StartsWith("Download fehlgeschlagen"))
         End Using
         Assert.Contains("404", My.Forms.Form1.StatusText)
+        Dim Datei As String = NeuerOrdner()
+        File.WriteAllText(Datei, "kein Zip")
+        My.Forms.Form1.Installieren(Datei)
+        Assert.StartsWith("Installation fehlgeschlagen", My.Forms.Form1.StatusText)
         Assert.False(Directory.Exists(My.Settings.Savepath))
     End Sub
 
