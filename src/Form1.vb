@@ -27,7 +27,7 @@ Public Class Form1
         prclist = Process.GetProcesses()
         Dim c As Integer = 0
         For Each Process As Process In prclist
-            If Process.ProcessName.ToString() = "Server_Manager_Installer" Then
+            If Process.ProcessName = "Server_Manager_Installer" Then
                 c += 1
 
             End If
@@ -37,11 +37,11 @@ Public Class Form1
                 MsgBox("Der Installer wird bereits ausgeführt!", vbOKOnly + vbCritical, "Fehler beim Starten")
                 End
             End If
-            If Process.ProcessName.ToString() = "Server_Manager_Updater" Then
+            If Process.ProcessName = "Server_Manager_Updater" Then
                 MsgBox("Du kannst das Programm nicht starten wenn der Updater Ausgeführt wird!", vbOKOnly + vbCritical, "Fehler beim Starten")
                 End
             End If
-            If Process.ProcessName.ToString() = "Server_Manager" Then
+            If Process.ProcessName = "Server_Manager" Then
                 MsgBox("Die Anwendung Server_manager wird bereits ausgeführt", vbOKOnly + vbCritical, "Fehler beim Starten")
                 End
             End If
