@@ -23,10 +23,8 @@ Public Class Form1
         ' Disabled before the checks so repeated clicks cannot run them twice; nothing in this
         ' form enables it again.
         Button1.Enabled = False
-        Dim prclist() As Process
-        prclist = Process.GetProcesses()
         Dim c As Integer = 0
-        For Each Process As Process In prclist
+        For Each Process As Process In Process.GetProcesses()
             If Process.ProcessName = "Server_Manager_Installer" Then
                 c += 1
 
