@@ -111,6 +111,7 @@ Public Class InstallerTests
     Sub DownloadUnpacksServerManagerZipIntoSavepathAndSavesIt()
         Dim Ordner As String = NeuerOrdner()
         My.Settings.Savepath = Ordner
+        My.Forms.Form1.Show()
         Using Server As Net.HttpListener = Bediene(File.ReadAllBytes(MacheZip()))
             My.Forms.Form1.Herunterladen()
             Warte(Function() My.Forms.Form1.StatusText = "Installation abgeschlossen")
@@ -123,6 +124,7 @@ Public Class InstallerTests
     <Fact>
     Sub FailedDownloadOrUnpackingInstallsNothingAndSaysWhy()
         My.Settings.Savepath = NeuerOrdner()
+        My.Forms.Form1.Show()
         Using Server As Net.HttpListener = Bediene(Nothing)
             My.Forms.Form1.Herunterladen()
             Warte(Function() My.Forms.Form1.StatusText.StartsWith("Download fehlgeschlagen"))
